@@ -1,0 +1,77 @@
+''' <summary>
+''' Writes both arrays to a .bpd file, one line per record: batting first, then pitching.
+''' </summary>
+Public Class ClassFileSave
+
+    Private MyMe As akzMain
+    Private TmpFullFileName As String
+    Private Cancel As Boolean = False
+
+    Public Sub New(ByRef MainForm As akzMain)
+
+        MyMe = MainForm
+        Cancel = False
+        ' Starts as the main form's current file, so this is returned when the dialog is
+        ' cancelled.
+        TmpFullFileName = MyMe.UsedFileFullName
+
+    End Sub
+
+    Public Function ShowSave() As Boolean
+        Using dlg As New SaveFileDialog
+            With dlg
+                .Filter = "秋風ファイル(*.bpd)|*.bpd"
+                .Title = "名前を付けて保存"
+                If .ShowDialog() = DialogResult.OK Then
+                    TmpFullFileName = .FileName
+                Else
+                    Cancel = True
+                End If
+            End With
+        End Using
+        Return Cancel
+    End Function
+
+    Public Sub FileSave(ByRef UsedFileName As String)
+
+        Try
+            Using sw As New System.IO.StreamWriter(UsedFileName, False, System.Text.Encoding.GetEncoding("utf-8"))
+                Dim num As Integer
+                ' CRLF line endings, UTF-8, and the file is overwritten rather than appended.
+                sw.NewLine = Chr(13) & Chr(10)
+
+                'バッテリング
+                If MyMe.BattiingDataArry Is Nothing = False Then
+                    For num = 0 To MyMe.BattiingDataArry.GetUpperBound(0)
+                        ' The type is forced to 0 for batting and 1 for pitching, matching the
+                        ' values FileOpen dispatches on when reloading.
+                        MyMe.BattiingDataArry(num).B = 0
+                        MyMe.BattiingDataArry(num).CreateSaveData()
+                        sw.WriteLine(MyMe.BattiingDataArry(num).SaveData)
+                    Next num
+                End If
+
+                '投手
+                If MyMe.PitchingDataArry Is Nothing = False Then
+                    For num = 0 To MyMe.PitchingDataArry.GetUpperBound(0)
+                        MyMe.PitchingDataArry(num).P = 1
+                        MyMe.PitchingDataArry(num).CreateSaveData()
+                        sw.WriteLine(MyMe.PitchingDataArry(num).SaveData)
+                    Next num
+                End If
+
+                sw.Close()
+                sw.Dispose()
+            End Using
+        Catch ex As System.IO.IOException
+            Exit Sub
+        End Try
+    End Sub
+
+    Public ReadOnly Property GetSaveFileFullName() As String
+        Get
+            Return TmpFullFileName
+        End Get
+    End Property
+
+End Class
