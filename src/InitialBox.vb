@@ -9,7 +9,7 @@ Public Class InitialBox
     Private _simkeep As Boolean
     Private _title As Integer
 
-    Sub New(ByRef _SettingAKZ As My.MySettings)
+    Sub New(ByRef _SettingAKZ As MySettings)
 
         ' この呼び出しは、Windows Form デザイナで必要です。
         InitializeComponent()
