@@ -84,12 +84,14 @@ Public NotInheritable Class ClassDelete
                     End If
                 Next
 
-                ' If every record was flagged, IndexU stays -1 and the array is left as it is,
-                ' flagged records included.
+                ' If every record was flagged, IndexU stays -1 and the array becomes Nothing,
+                ' like the emptied list box.
                 If IndexU > -1 Then
                     .BattiingDataArry = Nothing
                     .BattiingDataArry = TmpBattingArry  'BattiingDataArryコレクションを削除を免れた選手を含む状態で上書きする
                     TmpBattingArry = Nothing
+                Else
+                    .BattiingDataArry = Nothing
                 End If
             Else
                 .BattiingDataArry = Nothing
@@ -120,6 +122,8 @@ Public NotInheritable Class ClassDelete
                         .PitchingDataArry = Nothing
                         .PitchingDataArry = TmpPictingArry  'PitchingDataArryコレクションを削除を免れた選手を含む状態で上書きする
                         TmpPictingArry = Nothing
+                    Else
+                        .PitchingDataArry = Nothing
                     End If
                 Else
                     .PitchingDataArry = Nothing

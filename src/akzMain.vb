@@ -599,7 +599,8 @@ Public Class akzMain
 
     ''' <summary>
     ''' With no selection, SelectedItem would be Nothing, so the handler stops first. After removal
-    ''' only the active side is reset.
+    ''' only the active side is reset, and its indexes go to -1 so no input is written back to the
+    ''' player that now holds the deleted player's index.
     ''' </summary>
     Private Sub MenuPlayerDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPlayerDel.Click, PopDel.Click
         Dim Index As Integer = NameListBox(AVGorERA).SelectedIndex
@@ -614,9 +615,13 @@ Public Class akzMain
             Select Case AVGorERA
                 Case 0
                     Del.RemoveBattingData()
+                    BatterIndex = -1
+                    BefBatIndex = -1
                     ControlReset(False, True, False)
                 Case 1
                     Del.RemovePitcingData()
+                    PitcherIndex = -1
+                    BefPicIndex = -1
                     ControlReset(False, False, True)
             End Select
             Saved = False
