@@ -42,11 +42,16 @@ Public NotInheritable Class ClassAddName
             ' GetPlayerName has returned True, or Nothing is written. Any other BorA value changes
             ' only the list box.
             .NameListBox(_BorA).Items(_PlayerIndex) = _AddPlayer
+            ' The shown player's copy and caption take the new name too, or the next calculation
+            ' writes the old name back into the array.
+            .DataBox(_BorA).Text = _AddPlayer
             Select Case _BorA
                 Case 0
                     .BattiingDataArry(_PlayerIndex).Player = _AddPlayer
+                    .BattiingData.Player = _AddPlayer
                 Case 1
                     .PitchingDataArry(_PlayerIndex).Player = _AddPlayer
+                    .PitchingData.Player = _AddPlayer
             End Select
         End With
     End Sub
