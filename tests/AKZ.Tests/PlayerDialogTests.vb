@@ -64,7 +64,22 @@ Public Class PlayerDialogTests
     End Sub
 
     <Fact>
-    Public Sub DeletingTheOnlyPitcherLeavesNoRecord()
+    Public Sub SelectingAfterDeletingTheLastPlayerLoadsTheOther()
+        AddPlayers("山田", "鈴木")
+        F.NumNowDasu.Value = 20
+        F.ListBox0.SelectedIndex = 1
+        Answer(Of AKZ.DialogPlayer)(Sub(D) D.OK_Button.PerformClick())
+        F.PopDel.PerformClick()
+        F.ListBox0.SelectedIndex = 0
+        Assert.Equal({"山田", "20"}, {F.Box0.Text, F.NumNowDasu.Value.ToString})
+    End Sub
+
+    <Fact>
+    Public Sub DeletingTheOnlyPlayerLeavesNoRecord()
+        AddPlayers("山田")
+        Answer(Of AKZ.DialogPlayer)(Sub(D) D.OK_Button.PerformClick())
+        F.PopDel.PerformClick()
+        Assert.Null(F.BattiingDataArry)
         F.TabBox.SelectedIndex = 1
         AddPlayers("松坂")
         Answer(Of AKZ.DialogPlayer)(Sub(D) D.OK_Button.PerformClick())
