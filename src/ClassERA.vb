@@ -180,8 +180,7 @@ Public Class ClassERA
     End Function
     ''' <summary>
     ''' The threshold is the Innings setting plus OutCount thirds; an OutCount other than 1 or 2
-    ''' adds nothing. These literals equal the IndexToFraction results, so the equality checks later
-    ''' on match.
+    ''' adds nothing. These literals equal the IndexToFraction results.
     ''' </summary>
     Private Sub Reach()
 
@@ -235,8 +234,8 @@ Public Class ClassERA
     End Sub
 
     ''' <summary>
-    ''' Returns 1 or 2 only when the fractional part equals one of the exact thirds literals; any
-    ''' other value gives 0.
+    ''' Returns the thirds in the fractional part, counted by rounding, since a difference such as
+    ''' 1/3 - 2/3 leaves 0.666666666666666 and not the 2/3 literal.
     ''' </summary>
     Private Function ReachListIndex(ByVal ZanInning As Decimal) As Integer
         Dim FractStr As Integer
@@ -249,12 +248,12 @@ Public Class ClassERA
         Desmal = ZanInning - CType(DesmalNum, Decimal)
 
         If Desmal > 0 Then
-            Select Case Desmal
-                Case 0.333333333333333D
+            Select Case Round(Desmal * 3)
+                Case 1
                     '1/3
                     FractStr = 1
 
-                Case 0.666666666666667D
+                Case 2
                     '2/3
                     FractStr = 2
                 Case Else

@@ -36,6 +36,9 @@ Public Class CalculationTests
         Assert.Equal("2.57", F.LblEra0.Text)
         Assert.Equal({"143", "", "41"}, {F.LblIngA.Text, F.LblIngB.Text, F.LblJisekiten.Text})
         Assert.Equal("規定投球回まで 3  2/3イニングです", F.STB_Rulu.Text)
+        F.SettingsAKZ.OutCount = 1
+        F.CmbNowIng.SelectedIndex = 2
+        Assert.Equal("規定投球回まで 3  2/3イニングです", F.STB_Rulu.Text)
         F.NumNowIng.Value = 0
         F.CmbNowIng.SelectedIndex = 0
         Assert.Equal("∞", F.LblEra0.Text)
