@@ -17,7 +17,7 @@ Public NotInheritable Class AboutBox
             ApplicationTitle = System.IO.Path.GetFileNameWithoutExtension(My.Application.Info.AssemblyName)
         End If
         Me.Text = "バージョン情報 "
-        Me.LabelVersion.Text = System.String.Format("バージョン {0}", String.Concat(My.Application.Info.Version.Major.ToString, ".", My.Application.Info.Version.Minor.ToString, ".", My.Application.Info.Version.Revision.ToString))
+        Me.LabelVersion.Text = System.String.Format("バージョン {0}", String.Concat(My.Application.Info.Version.Major.ToString, ".", My.Application.Info.Version.Minor.ToString, ".", My.Application.Info.Version.Build.ToString))
         Me.LabelCopyright.Text = My.Application.Info.Copyright
 
     End Sub
