@@ -59,10 +59,10 @@ Public Class ClassFileOpen
     End Property
 
     'ファイルのオープンの処理そのもの
-    Public Sub FileOpen(ByRef UsedFileFullName As String)
+    Public Function FileOpen(ByRef UsedFileFullName As String) As Boolean
 
-        ' Any failure (unreadable file, short row, bad number) is swallowed. Rows read before it
-        ' stay in the arrays, and the list boxes are not refreshed.
+        ' Any failure (unreadable file, short row, bad number) drops the rows read before it, is
+        ' shown to the user and gives False.
         Try
             Using sr As New System.IO.StreamReader(UsedFileFullName, System.Text.Encoding.GetEncoding("utf-8"))
 
@@ -129,10 +129,14 @@ Public Class ClassFileOpen
                 Next i
             End If
         Catch ex As Exception
-            'なにもしない
+            _mainform.BattiingDataArry = Nothing
+            _mainform.PitchingDataArry = Nothing
+            MessageBox.Show("ファイルを読み込めませんでした", "秋風", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
         End Try
+        Return True
 
-    End Sub
+    End Function
 
     Public ReadOnly Property GetOpenFileFullName() As String
         Get

@@ -32,7 +32,10 @@ Public Class ClassFileSave
         Return Cancel
     End Function
 
-    Public Sub FileSave(ByRef UsedFileName As String)
+    ''' <summary>
+    ''' False, after telling the user, when the file can't be written.
+    ''' </summary>
+    Public Function FileSave(ByRef UsedFileName As String) As Boolean
 
         Try
             Using sw As New System.IO.StreamWriter(UsedFileName, False, System.Text.Encoding.GetEncoding("utf-8"))
@@ -63,10 +66,12 @@ Public Class ClassFileSave
                 sw.Close()
                 sw.Dispose()
             End Using
-        Catch ex As System.IO.IOException
-            Exit Sub
+        Catch ex As Exception
+            MessageBox.Show("ファイルを保存できませんでした", "秋風", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     Public ReadOnly Property GetSaveFileFullName() As String
         Get

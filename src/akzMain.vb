@@ -131,13 +131,15 @@ Public Class akzMain
                 .CmbNowIng.SelectedIndex = 0
                 .CmbSimIng.SelectedIndex = 0
                 ' The last file is reopened only when auto-open is on and the file still exists.
-                ' Otherwise the name is dropped.
+                ' Otherwise, or when it can't be read, the name is dropped.
                 If .SettingsAKZ.FileOpen Then
                     .MenuAutoOpen.Checked = .SettingsAKZ.FileOpen
                     UsedFileFullName = .SettingsAKZ.FileName
                     If File.Exists(UsedFileFullName) Then
                         FO = New ClassFileOpen(Me)
-                        FO.FileOpen(UsedFileFullName)
+                        If Not FO.FileOpen(UsedFileFullName) Then
+                            UsedFileFullName = String.Empty
+                        End If
                     Else
                         UsedFileFullName = String.Empty
                         .STB_Rulu.Text = String.Empty
@@ -483,17 +485,25 @@ Public Class akzMain
 
     ''' <summary>
     ''' DataNothing runs before the dialog opens, so the lists and file name are already cleared
-    ''' even if the dialog is then cancelled.
+    ''' even if the dialog is then cancelled. A file that can't be read leaves them cleared. As in
+    ''' MenuNewFile_Click, the empty lists count as saved.
     ''' </summary>
     Private Sub MenuFileOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuFileOpen.Click
+        If Not ConfirmDiscard() Then
+            Exit Sub
+        End If
         DataNothing()
+        Saved = True
         Dim FO As ClassFileOpen
         FO = New ClassFileOpen(Me)
         FO.ShowOpen()
         Try
             If Not FO.GetCancel AndAlso FO.GetOpenFileName IsNot String.Empty Then
                 UsedFileFullName = FO.GetOpenFileFullName
-                FO.FileOpen(UsedFileFullName)
+                If Not FO.FileOpen(UsedFileFullName) Then
+                    UsedFileFullName = String.Empty
+                    Exit Sub
+                End If
                 SettingsAKZ.FileName = UsedFileFullName
                 TitleBar.SetTitle(Me, SettingsAKZ.TabIndex)
             End If
@@ -502,9 +512,29 @@ Public Class akzMain
     End Sub
 
     ''' <summary>
+    ''' Asks as closing does before the lists are emptied. False keeps them: Cancel was chosen, or Yes
+    ''' was chosen and nothing was saved.
+    ''' </summary>
+    Private Function ConfirmDiscard() As Boolean
+        If Not Saved Then
+            Select Case MessageBox.Show("変更を保存しますか", "秋風", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                Case DialogResult.Yes
+                    FileSave()
+                    Return Saved
+                Case DialogResult.Cancel
+                    Return False
+            End Select
+        End If
+        Return True
+    End Function
+
+    ''' <summary>
     ''' An empty list counts as saved, so closing asks nothing.
     ''' </summary>
     Private Sub MenuNewFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuNewFile.Click
+        If Not ConfirmDiscard() Then
+            Exit Sub
+        End If
         DataNothing()
         Saved = True
     End Sub
@@ -519,7 +549,7 @@ Public Class akzMain
 
     ''' <summary>
     ''' A True result from ShowSave is treated as a cancelled dialog, here and in FileSaveAs.
-    ''' Nothing is written and Saved keeps its value.
+    ''' Nothing is written and Saved keeps its value, as it does when the file can't be written.
     ''' </summary>
     Private Sub FileSave()
         Dim FS As ClassFileSave
@@ -529,9 +559,13 @@ Public Class akzMain
                 Exit Sub
             End If
             UsedFileFullName = FS.GetSaveFileFullName
-            FS.FileSave(UsedFileFullName)
+            If Not FS.FileSave(UsedFileFullName) Then
+                Exit Sub
+            End If
         Else
-            FS.FileSave(UsedFileFullName)
+            If Not FS.FileSave(UsedFileFullName) Then
+                Exit Sub
+            End If
         End If
         ' The title is refreshed after saving only when the TitleBar setting is 2. Other title
         ' settings leave it unchanged here.
@@ -546,7 +580,9 @@ Public Class akzMain
         FS = New ClassFileSave(Me)
         If Not FS.ShowSave Then
             UsedFileFullName = FS.GetSaveFileFullName
-            FS.FileSave(UsedFileFullName)
+            If Not FS.FileSave(UsedFileFullName) Then
+                Exit Sub
+            End If
             If SettingsAKZ.TitleBar = 2 Then
                 TitleBar.SetTitle(Me, 2)
             End If

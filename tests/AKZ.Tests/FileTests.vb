@@ -45,6 +45,13 @@ Public Class FileTests
         Assert.True(F.MenuAutoOpen.Checked)
         Assert.Equal("山田", F.ListBox0.Items(0))
         Assert.Equal(BpdPath, F.UsedFileFullName)
+        File.WriteAllText(BpdPath, "0" & vbTab & "鈴木" & vbCrLf)
+        F.Close()
+        Dim Told = AnswerMessage("秋風", DialogResult.OK)
+        F = StartMain()
+        Assert.Equal("ファイルを読み込めませんでした", Told(0))
+        Assert.Null(F.BattiingDataArry)
+        Assert.Equal(String.Empty, F.UsedFileFullName)
     End Sub
 
     <Fact>
@@ -69,5 +76,38 @@ Public Class FileTests
         F.Close()
         Assert.Equal("変更を保存しますか", Asked(0))
         Assert.Equal("0" & vbTab & "山田" & vbTab & "0" & vbTab & "0" & vbTab & "0" & vbCrLf, File.ReadAllText(BpdPath))
+    End Sub
+
+    <Fact>
+    Public Sub NewFileWithChangesAsksFirst()
+        AddPlayers("山田")
+        Dim Asked = AnswerMessage("秋風", DialogResult.Cancel)
+        F.MenuNewFile.PerformClick()
+        Assert.Equal("変更を保存しますか", Asked(0))
+        Assert.Equal("山田", F.ListBox0.Items(0))
+    End Sub
+
+    <Fact>
+    Public Sub SavingALockedFileSaysSoAndStaysUnsaved()
+        AddPlayers("山田")
+        SaveAs()
+        F.NumNowDasu.Value = 10
+        Dim Told = AnswerMessage("秋風", DialogResult.OK)
+        Using Lock As New FileStream(BpdPath, FileMode.Open, FileAccess.Read, FileShare.None)
+            F.MenuFileSave.PerformClick()
+        End Using
+        Assert.Equal("ファイルを保存できませんでした", Told(0))
+        Assert.False(F.Saved)
+    End Sub
+
+    <Fact>
+    Public Sub OpeningAFileWithAShortRowSaysSoAndLoadsNothing()
+        File.WriteAllText(BpdPath, "0" & vbTab & "山田" & vbTab & "400" & vbTab & "100" & vbTab & "30" & vbCrLf & "0" & vbTab & "鈴木" & vbCrLf)
+        AnswerFile("開く", BpdPath)
+        Dim Told = AnswerMessage("秋風", DialogResult.OK)
+        F.MenuFileOpen.PerformClick()
+        Assert.Equal("ファイルを読み込めませんでした", Told(0))
+        Assert.Null(F.BattiingDataArry)
+        Assert.Equal(String.Empty, F.UsedFileFullName)
     End Sub
 End Class

@@ -38,14 +38,14 @@ Public MustInherit Class MainFormTest
     End Sub
 
     ''' <summary>
-    ''' Runs Act on the next visible form of type T other than the main form (and with the given
+    ''' Runs Act on the next visible form of type T other than a main form (and with the given
     ''' title, where one is given) once it is open.
     ''' </summary>
     Protected Sub Answer(Of T As Form)(Act As Action(Of T), Optional Title As String = Nothing)
         Dim Tm As New Timer With {.Interval = 50}
         AddHandler Tm.Tick, Sub()
                                 For Each D As Form In Application.OpenForms
-                                    If TypeOf D Is T AndAlso D IsNot F AndAlso D.Visible AndAlso (Title Is Nothing OrElse D.Text = Title) Then
+                                    If TypeOf D Is T AndAlso TypeOf D IsNot AKZ.akzMain AndAlso D.Visible AndAlso (Title Is Nothing OrElse D.Text = Title) Then
                                         Tm.Dispose()
                                         Act(DirectCast(D, T))
                                         Return
