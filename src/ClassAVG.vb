@@ -10,8 +10,8 @@ Public Class ClassAVG
     Dim _allDasu, _allHit As Decimal
     Dim _nowDaseki As Decimal
 
-    Sub New(ByRef MinAkz As akzMain)
-        _mainAkz = MinAkz
+    Sub New(ByRef MainAkz As akzMain)
+        _mainAkz = MainAkz
     End Sub
 
     '指定された選手のAVG戦績を再計算する

@@ -37,7 +37,7 @@ Public NotInheritable Class ClassAddNameArry
     End Function
 
 
-    Public Function SetNameArry() As String()
+    Public Function GetAddNameArry() As String()
         Return addname
     End Function
 
@@ -84,7 +84,7 @@ Public NotInheritable Class ClassAddNameArry
         Catch ex As Exception
 
         Finally
-            ' This is cleared even after a failure, so SetNameArry then returns Nothing.
+            ' This is cleared even after a failure, so GetAddNameArry then returns Nothing.
             addname = Nothing
 
         End Try

@@ -28,7 +28,7 @@ Public Class ClassERA
         Try
 
             Dim sim_score(2) As Decimal
-            Dim [strIng]() As String
+            Dim str_score_rou() As String
 
 
             With _mainAkz
@@ -100,43 +100,43 @@ Public Class ClassERA
 
                 End With
 
-                ReDim [strIng](2)
+                ReDim str_score_rou(2)
 
                 Dim rounum As Integer = _mainAkz.ScrlERA.Value
 
                 _mainAkz.LblEra0.Tag = sim_score(0)
                 If sim_score(0) = -1 Then
-                    [strIng](0) = "∞"
+                    str_score_rou(0) = "∞"
                 ElseIf sim_score(0) = -2 Then
-                    [strIng](0) = String.Empty
+                    str_score_rou(0) = String.Empty
                 Else
-                    [strIng](0) = RoundPotition.RoundAE(sim_score(0), rounum, "0.")
+                    str_score_rou(0) = RoundPotition.RoundAE(sim_score(0), rounum, "0.")
 
                 End If
                 _mainAkz.LblEra1.Tag = sim_score(1)
                 If sim_score(1) = -1 Then
-                    [strIng](1) = "∞"
+                    str_score_rou(1) = "∞"
                 ElseIf sim_score(1) = -2 Then
-                    [strIng](1) = String.Empty
+                    str_score_rou(1) = String.Empty
                 Else
-                    [strIng](1) = RoundPotition.RoundAE(sim_score(1), rounum, "0.")
+                    str_score_rou(1) = RoundPotition.RoundAE(sim_score(1), rounum, "0.")
 
                 End If
                 _mainAkz.LblEra2.Tag = sim_score(2)
                 If sim_score(2) = -1 Then
-                    [strIng](2) = "∞"
+                    str_score_rou(2) = "∞"
                 ElseIf sim_score(2) = -2 Then
-                    [strIng](2) = String.Empty
+                    str_score_rou(2) = String.Empty
                 Else
-                    [strIng](2) = RoundPotition.RoundAE(sim_score(2), rounum, "0.")
+                    str_score_rou(2) = RoundPotition.RoundAE(sim_score(2), rounum, "0.")
 
                 End If
 
 
                 _mainAkz.LblJisekiten.Text = _allJisekiten.ToString
-                _mainAkz.LblEra0.Text = [strIng](0)
-                _mainAkz.LblEra1.Text = [strIng](1)
-                _mainAkz.LblEra2.Text = [strIng](2)
+                _mainAkz.LblEra0.Text = str_score_rou(0)
+                _mainAkz.LblEra1.Text = str_score_rou(1)
+                _mainAkz.LblEra2.Text = str_score_rou(2)
                 _mainAkz.LblIngA.Text = _allInningA.ToString
                 _mainAkz.LblIngB.Text = CreateBunsu(CType(_allInningB, Decimal))
 
@@ -238,28 +238,28 @@ Public Class ClassERA
     ''' 1/3 - 2/3 leaves 0.666666666666666 and not the 2/3 literal.
     ''' </summary>
     Private Function ReachListIndex(ByVal ZanInning As Decimal) As Integer
-        Dim FractStr As Integer
-        Dim DesmalNum As Integer
-        Dim Desmal As Decimal
+        Dim FractIndex As Integer
+        Dim WholeNum As Integer
+        Dim Fraction As Decimal
         If ZanInning > 0 Then
-            DesmalNum = Fix(ZanInning)
+            WholeNum = Fix(ZanInning)
         End If
 
-        Desmal = ZanInning - CType(DesmalNum, Decimal)
+        Fraction = ZanInning - CType(WholeNum, Decimal)
 
-        If Desmal > 0 Then
-            Select Case Round(Desmal * 3)
+        If Fraction > 0 Then
+            Select Case Round(Fraction * 3)
                 Case 1
                     '1/3
-                    FractStr = 1
+                    FractIndex = 1
 
                 Case 2
                     '2/3
-                    FractStr = 2
+                    FractIndex = 2
                 Case Else
             End Select
         End If
-        Return FractStr
+        Return FractIndex
     End Function
 
     ''' <summary>

@@ -3,17 +3,17 @@
 ''' </summary>
 Public Class ClassFileSave
 
-    Private MyMe As akzMain
+    Private _mainform As akzMain
     Private TmpFullFileName As String
     Private Cancel As Boolean = False
 
     Public Sub New(ByRef MainForm As akzMain)
 
-        MyMe = MainForm
+        _mainform = MainForm
         Cancel = False
         ' Starts as the main form's current file, so this is returned when the dialog is
         ' cancelled.
-        TmpFullFileName = MyMe.UsedFileFullName
+        TmpFullFileName = _mainform.UsedFileFullName
 
     End Sub
 
@@ -44,22 +44,22 @@ Public Class ClassFileSave
                 sw.NewLine = Chr(13) & Chr(10)
 
                 'バッテリング
-                If MyMe.BattiingDataArry Is Nothing = False Then
-                    For num = 0 To MyMe.BattiingDataArry.GetUpperBound(0)
+                If _mainform.BattiingDataArry Is Nothing = False Then
+                    For num = 0 To _mainform.BattiingDataArry.GetUpperBound(0)
                         ' The type is forced to 0 for batting and 1 for pitching, matching the
                         ' values FileOpen dispatches on when reloading.
-                        MyMe.BattiingDataArry(num).B = 0
-                        MyMe.BattiingDataArry(num).CreateSaveData()
-                        sw.WriteLine(MyMe.BattiingDataArry(num).SaveData)
+                        _mainform.BattiingDataArry(num).B = 0
+                        _mainform.BattiingDataArry(num).CreateSaveData()
+                        sw.WriteLine(_mainform.BattiingDataArry(num).SaveData)
                     Next num
                 End If
 
                 '投手
-                If MyMe.PitchingDataArry Is Nothing = False Then
-                    For num = 0 To MyMe.PitchingDataArry.GetUpperBound(0)
-                        MyMe.PitchingDataArry(num).P = 1
-                        MyMe.PitchingDataArry(num).CreateSaveData()
-                        sw.WriteLine(MyMe.PitchingDataArry(num).SaveData)
+                If _mainform.PitchingDataArry Is Nothing = False Then
+                    For num = 0 To _mainform.PitchingDataArry.GetUpperBound(0)
+                        _mainform.PitchingDataArry(num).P = 1
+                        _mainform.PitchingDataArry(num).CreateSaveData()
+                        sw.WriteLine(_mainform.PitchingDataArry(num).SaveData)
                     Next num
                 End If
 

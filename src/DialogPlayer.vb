@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Asks for player names (AddArry: one a line; AddData and ReName: one name) or confirms a delete.
-''' BorA 0 is the batting side and 1 the pitching side; DlgMode is an akzMain.DloMode value.
+''' BorA 0 is the batting side and 1 the pitching side; DlgMode is an akzMain.DlgMode value.
 ''' </summary>
 Public Class DialogPlayer
     Private _bora As Integer
@@ -25,7 +25,7 @@ Public Class DialogPlayer
     Public Sub FormDesign()
         Dim Side As String = If(_bora = 0, "打者", "投手")
         Select Case _dlgmode
-            Case akzMain.DloMode.AddArry
+            Case akzMain.DlgMode.AddArry
                 Me.Text = Side & "の選手名を追加"
                 Label1.Text = "選手名(1行に1人)(&N):"
                 TxtName.Multiline = True
@@ -33,12 +33,12 @@ Public Class DialogPlayer
                 TxtName.ScrollBars = ScrollBars.Vertical
                 Me.ClientSize = New System.Drawing.Size(242, 188)
                 TxtName.Height = OK_Button.Top - TxtName.Top - 9
-            Case akzMain.DloMode.AddData
+            Case akzMain.DlgMode.AddData
                 Me.Text = Side & "の選手データを追加"
-            Case akzMain.DloMode.ReName
+            Case akzMain.DlgMode.ReName
                 Me.Text = Side & "の選手名を変更"
                 TxtName.Text = _playername
-            Case akzMain.DloMode.Delete
+            Case akzMain.DlgMode.Delete
                 Me.Text = Side & "の選手データを削除"
                 Label1.Text = "「" & _playername & "」を削除しますか？"
                 TxtName.Visible = False
@@ -50,7 +50,7 @@ Public Class DialogPlayer
     ''' Without a name, OK stays off in the add and rename modes, so the dialog cannot close with OK.
     ''' </summary>
     Private Sub TxtName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtName.TextChanged
-        OK_Button.Enabled = _dlgmode = akzMain.DloMode.Delete OrElse TxtName.Text.Trim <> String.Empty
+        OK_Button.Enabled = _dlgmode = akzMain.DlgMode.Delete OrElse TxtName.Text.Trim <> String.Empty
     End Sub
 
     Public ReadOnly Property GetAddName() As String

@@ -1,12 +1,12 @@
 Public Class ToolTips
 
-    Public Shared Sub SetToolTips(ByRef MinForm As akzMain)
+    Public Shared Sub SetToolTips(ByRef MainForm As akzMain)
 
         ' Errors are ignored, so a tooltip already set keeps its new text.
         Try
 
 
-            With MinForm
+            With MainForm
                 ' The tooltip text follows the Reach and Mode settings.
                 If .SettingsAKZ.Reach = True Then
                     .STB_Rulu.ToolTipText = "今後の成績を含めて計算しています"

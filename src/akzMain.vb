@@ -21,7 +21,7 @@ Public Class akzMain
     ''' Delete is -1, ReName 0, AddArry 1, AddData 2. The value is passed to the dialog helper
     ''' classes to say which operation they serve.
     ''' </summary>
-    Enum DloMode As Integer
+    Enum DlgMode As Integer
         Delete = -1
         ReName
         AddArry
@@ -59,7 +59,7 @@ Public Class akzMain
 
 #Region "定数"
     Private Const MODE_AVG As String = "打率モード"
-    Private Const NODE_ERA As String = "防御率モード"
+    Private Const MODE_ERA As String = "防御率モード"
     Private Const DefSize As Integer = 560
     Private Const MinSize As Integer = 390
 #End Region
@@ -174,7 +174,7 @@ Public Class akzMain
                     Case 0
                         .STB_Mode.Text = MODE_AVG
                     Case 1
-                        .STB_Mode.Text = NODE_ERA
+                        .STB_Mode.Text = MODE_ERA
                 End Select
                 .STB_Rulu.Text = String.Empty
             End With
@@ -597,7 +597,7 @@ Public Class akzMain
     Private Sub MenuPalyerAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuPalyerAdd.Click, PopAdd.Click
         Dim AddName As ClassAddNameArry
         Dim Count As Integer = NameListBox(AVGorERA).Items.Count
-        AddName = New ClassAddNameArry(Me, AVGorERA, DloMode.AddArry, Count)
+        AddName = New ClassAddNameArry(Me, AVGorERA, DlgMode.AddArry, Count)
         If AddName.GetNameArry Then
             Select Case AVGorERA
                 Case 0
@@ -617,7 +617,7 @@ Public Class akzMain
         Dim AddData As ClassAddData
         Dim LastIndex As Integer
         Try
-            AddData = New ClassAddData(Me, AVGorERA, DloMode.AddData)
+            AddData = New ClassAddData(Me, AVGorERA, DlgMode.AddData)
             If AddData.GetPlayerName Then
                 Select Case AVGorERA
                     Case 0
@@ -645,7 +645,7 @@ Public Class akzMain
         End If
         Dim Del As ClassDelete
         Dim PlayerName As String = NameListBox(AVGorERA).SelectedItem.ToString
-        Del = New ClassDelete(Me, AVGorERA, DloMode.Delete, PlayerName, Index)
+        Del = New ClassDelete(Me, AVGorERA, DlgMode.Delete, PlayerName, Index)
         If Del.RemovePlayerName Then
             Del.SetRemoveListAndFlg()
             Select Case AVGorERA
@@ -669,7 +669,7 @@ Public Class akzMain
         If Index > -1 Then
             Dim ReName As ClassAddName
             Dim PlayerName As String = NameListBox(AVGorERA).SelectedItem.ToString
-            ReName = New ClassAddName(Me, AVGorERA, DloMode.ReName, PlayerName, Index)
+            ReName = New ClassAddName(Me, AVGorERA, DlgMode.ReName, PlayerName, Index)
             If ReName.GetPlayerName Then
                 ReName.PlayerReName()
                 Saved = False
@@ -1130,7 +1130,7 @@ Public Class akzMain
                 Case 1
                     DataBox(0).Visible = False
                     DataBox(1).Visible = True
-                    STB_Mode.Text = NODE_ERA
+                    STB_Mode.Text = MODE_ERA
                     If ListBox1.SelectedIndex >= 0 Then
                         CalcERA()
                     End If
