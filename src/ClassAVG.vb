@@ -111,7 +111,7 @@ save_flg_false:
 
             ' BatterIndex -1 means no batter is selected, so nothing is written back.
             If _mainAkz.BatterIndex > -1 Then
-                _mainAkz.BattiingDataArry(_mainAkz.BatterIndex) = My.Forms.akzMain.BattiingData
+                _mainAkz.BattiingDataArry(_mainAkz.BatterIndex) = _mainAkz.BattiingData
             End If
 
         Else

@@ -138,7 +138,7 @@ Public Class ClassERA
                 _mainAkz.LblEra1.Text = str_score_rou(1)
                 _mainAkz.LblEra2.Text = str_score_rou(2)
                 _mainAkz.LblIngA.Text = _allInningA.ToString
-                _mainAkz.LblIngB.Text = CreateBunsu(CType(_allInningB, Decimal))
+                _mainAkz.LblIngB.Text = CreateBunsu(_allInningB)
 
                 ' DecimalToBunsu always returns the whole part, a space, then "1/3", "2/3" or
                 ' nothing, so the split always has two parts. Example: 5.666666666666667 gives 5
@@ -322,9 +322,9 @@ Public Class ClassERA
         If zan = 0 Then
             BunsuStr = String.Empty
         ElseIf zan = myFormatZan(1) Then
-            BunsuStr = CType("1/3", String)
+            BunsuStr = "1/3"
         ElseIf zan = myFormatZan(2) Then
-            BunsuStr = CType("2/3", String)
+            BunsuStr = "2/3"
         Else
             BunsuStr = String.Empty
         End If

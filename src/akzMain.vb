@@ -214,8 +214,7 @@ Public Class akzMain
             End If
             NumNowDaseki.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumNowDaseki.Value
-            NumNowDaseki.Value = OldValue
+            NumNowDaseki.Value = NumNowDaseki.Value
         End Try
     End Sub
 
@@ -227,8 +226,7 @@ Public Class akzMain
             End If
             NumSimDaseki.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumSimDaseki.Value
-            NumSimDaseki.Value = OldValue
+            NumSimDaseki.Value = NumSimDaseki.Value
         End Try
     End Sub
 
@@ -240,8 +238,7 @@ Public Class akzMain
             End If
             NumNowDasu.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumNowDasu.Value
-            NumNowDasu.Value = OldValue
+            NumNowDasu.Value = NumNowDasu.Value
         End Try
     End Sub
 
@@ -253,8 +250,7 @@ Public Class akzMain
             End If
             NumSimDasu.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumSimDasu.Value
-            NumSimDasu.Value = OldValue
+            NumSimDasu.Value = NumSimDasu.Value
         End Try
     End Sub
 
@@ -266,8 +262,7 @@ Public Class akzMain
             End If
             NumNowHit.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumNowHit.Value
-            NumNowHit.Value = OldValue
+            NumNowHit.Value = NumNowHit.Value
         End Try
     End Sub
 
@@ -279,8 +274,7 @@ Public Class akzMain
             End If
             NumSimHit.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumSimHit.Value
-            NumSimHit.Value = OldValue
+            NumSimHit.Value = NumSimHit.Value
         End Try
     End Sub
 
@@ -292,8 +286,7 @@ Public Class akzMain
             End If
             NumNowIng.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumNowIng.Value
-            NumNowIng.Value = OldValue
+            NumNowIng.Value = NumNowIng.Value
         End Try
     End Sub
 
@@ -305,8 +298,7 @@ Public Class akzMain
             End If
             NumSimIng.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumSimIng.Value
-            NumSimIng.Value = OldValue
+            NumSimIng.Value = NumSimIng.Value
         End Try
     End Sub
 
@@ -318,8 +310,7 @@ Public Class akzMain
             End If
             NumNowJisekiten.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumNowJisekiten.Value
-            NumNowJisekiten.Value = OldValue
+            NumNowJisekiten.Value = NumNowJisekiten.Value
         End Try
     End Sub
 
@@ -331,8 +322,7 @@ Public Class akzMain
             End If
             NumSimJisekiten.Value = Value
         Catch ex As Exception
-            Dim OldValue As Decimal = NumSimJisekiten.Value
-            NumSimJisekiten.Value = OldValue
+            NumSimJisekiten.Value = NumSimJisekiten.Value
         End Try
     End Sub
 
@@ -760,11 +750,7 @@ Public Class akzMain
     ''' is selected.
     ''' </summary>
     Private Sub MenuONOFF()
-        Dim BoxText As String
-        Dim Index As Integer = -1
-        Index = NameListBox(AVGorERA).SelectedIndex
-        BoxText = String.Empty
-        BoxText = DataBox(AVGorERA).Text
+        Dim Index As Integer = NameListBox(AVGorERA).SelectedIndex
         With Me
             If Index = -1 Then
                 .MenuName.Enabled = False
@@ -878,7 +864,7 @@ Public Class akzMain
             Try
                 Avg = CDec(LblAvg0.Tag)
                 If Not (Avg = -1) And Not (Avg = -2) Then
-                    LblAvg0.Text = RoundPotition.RoundAE(CDec(LblAvg0.Tag), Digits, "#.")
+                    LblAvg0.Text = RoundPotition.RoundAE(Avg, Digits, "#.")
                 End If
             Catch ex0 As Exception
                 LblAvg0.Text = String.Empty
@@ -886,7 +872,7 @@ Public Class akzMain
             Try
                 Avg = CDec(LblAvg1.Tag)
                 If Not (Avg = -1) And Not (Avg = -2) Then
-                    LblAvg1.Text = RoundPotition.RoundAE(CDec(LblAvg1.Tag), Digits, "#.")
+                    LblAvg1.Text = RoundPotition.RoundAE(Avg, Digits, "#.")
                 End If
             Catch ex1 As Exception
                 LblAvg1.Text = String.Empty
@@ -894,7 +880,7 @@ Public Class akzMain
             Try
                 Avg = CDec(LblAvg2.Tag)
                 If Not (Avg = -1) And Not (Avg = -2) Then
-                    LblAvg2.Text = RoundPotition.RoundAE(CDec(LblAvg2.Tag), Digits, "#.")
+                    LblAvg2.Text = RoundPotition.RoundAE(Avg, Digits, "#.")
                 End If
             Catch ex2 As Exception
                 LblAvg2.Text = String.Empty
