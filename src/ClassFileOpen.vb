@@ -79,7 +79,7 @@ Public Class ClassFileOpen
                 'データをシーケンシャルに全て読みだす
                 Do While sr.Peek() > -1
                     str = sr.ReadLine    '全てのバッテリングデータの読込
-                    row = Microsoft.VisualBasic.Split(str, Chr(9))
+                    row = Microsoft.VisualBasic.Split(str, vbTab)
                     ' Column 0 is the record type: "0" batting, "1" pitching; lines with any other
                     ' value are skipped.
                     Select Case row(0)

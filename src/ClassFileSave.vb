@@ -41,7 +41,7 @@ Public Class ClassFileSave
             Using sw As New System.IO.StreamWriter(UsedFileName, False, System.Text.Encoding.GetEncoding("utf-8"))
                 Dim num As Integer
                 ' CRLF line endings, UTF-8, and the file is overwritten rather than appended.
-                sw.NewLine = Chr(13) & Chr(10)
+                sw.NewLine = vbCrLf
 
                 'バッテリング
                 If _mainform.BattiingDataArry Is Nothing = False Then

@@ -202,14 +202,14 @@ Public Class akzMain
 
     ''' <summary>
     ''' This pushes typed text into Value at once, so ValueChanged (and the calculation) fires while
-    ''' typing, not only when focus leaves. A number outside 0 to 9999 (the designer Maximum), or
+    ''' typing, not only when focus leaves. A number outside Minimum to Maximum (0 to 9999), or
     ''' text that is not a number, leaves Value as it was. Setting an unchanged Value raises no
     ''' ValueChanged. The other nine TextChanged handlers below follow the same rule.
     ''' </summary>
     Private Sub NumNowDaseki_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumNowDaseki.TextChanged
         Try
             Dim Value As Decimal = CDec(NumNowDaseki.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumNowDaseki.Maximum OrElse Value < NumNowDaseki.Minimum Then
                 Value = NumNowDaseki.Value
             End If
             NumNowDaseki.Value = Value
@@ -221,7 +221,7 @@ Public Class akzMain
     Private Sub NumSimDaseki_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumSimDaseki.TextChanged
         Try
             Dim Value As Decimal = CDec(NumSimDaseki.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumSimDaseki.Maximum OrElse Value < NumSimDaseki.Minimum Then
                 Value = NumSimDaseki.Value
             End If
             NumSimDaseki.Value = Value
@@ -233,7 +233,7 @@ Public Class akzMain
     Private Sub NumNowDasu_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumNowDasu.TextChanged
         Try
             Dim Value As Decimal = CDec(NumNowDasu.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumNowDasu.Maximum OrElse Value < NumNowDasu.Minimum Then
                 Value = NumNowDasu.Value
             End If
             NumNowDasu.Value = Value
@@ -245,7 +245,7 @@ Public Class akzMain
     Private Sub NumSimDasu_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumSimDasu.TextChanged
         Try
             Dim Value As Decimal = CDec(NumSimDasu.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumSimDasu.Maximum OrElse Value < NumSimDasu.Minimum Then
                 Value = NumSimDasu.Value
             End If
             NumSimDasu.Value = Value
@@ -257,7 +257,7 @@ Public Class akzMain
     Private Sub NumNowHit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumNowHit.TextChanged
         Try
             Dim Value As Decimal = CDec(NumNowHit.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumNowHit.Maximum OrElse Value < NumNowHit.Minimum Then
                 Value = NumNowHit.Value
             End If
             NumNowHit.Value = Value
@@ -269,7 +269,7 @@ Public Class akzMain
     Private Sub NumSimHit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumSimHit.TextChanged
         Try
             Dim Value As Decimal = CDec(NumSimHit.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumSimHit.Maximum OrElse Value < NumSimHit.Minimum Then
                 Value = NumSimHit.Value
             End If
             NumSimHit.Value = Value
@@ -281,7 +281,7 @@ Public Class akzMain
     Private Sub NumNowIng_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumNowIng.TextChanged
         Try
             Dim Value As Decimal = CDec(NumNowIng.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumNowIng.Maximum OrElse Value < NumNowIng.Minimum Then
                 Value = NumNowIng.Value
             End If
             NumNowIng.Value = Value
@@ -293,7 +293,7 @@ Public Class akzMain
     Private Sub NumSimIng_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumSimIng.TextChanged
         Try
             Dim Value As Decimal = CDec(NumSimIng.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumSimIng.Maximum OrElse Value < NumSimIng.Minimum Then
                 Value = NumSimIng.Value
             End If
             NumSimIng.Value = Value
@@ -305,7 +305,7 @@ Public Class akzMain
     Private Sub NumNowJisekiten_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumNowJisekiten.TextChanged
         Try
             Dim Value As Decimal = CDec(NumNowJisekiten.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumNowJisekiten.Maximum OrElse Value < NumNowJisekiten.Minimum Then
                 Value = NumNowJisekiten.Value
             End If
             NumNowJisekiten.Value = Value
@@ -317,7 +317,7 @@ Public Class akzMain
     Private Sub NumSimJisekiten_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles NumSimJisekiten.TextChanged
         Try
             Dim Value As Decimal = CDec(NumSimJisekiten.Text)
-            If Value > 9999 OrElse Value < 0 Then
+            If Value > NumSimJisekiten.Maximum OrElse Value < NumSimJisekiten.Minimum Then
                 Value = NumSimJisekiten.Value
             End If
             NumSimJisekiten.Value = Value
